@@ -96,7 +96,7 @@ Public Class PaymentNotificationRequest
             Amount = Convert.ToDecimal(ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("Amount").Value, New CultureInfo("en-GB"))
             ServiceUrl = ExportDataXML.Element("PaymentNotificationRequest").Element("ServiceUrl").Value
             ServiceUsername = ExportDataXML.Element("PaymentNotificationRequest").Element("ServiceUsername").Value
-            RouteId = ExportDataXML.Element("PaymentNotificationRequest").Element("ServicePassword").Value
+            ServicePassword = ExportDataXML.Element("PaymentNotificationRequest").Element("ServicePassword").Value
             FtpUrl = ExportDataXML.Element("PaymentNotificationRequest").Element("FtpUrl").Value
             FTPUsername = ExportDataXML.Element("PaymentNotificationRequest").Element("FtpUsername").Value
             FTPPassword = ExportDataXML.Element("PaymentNotificationRequest").Element("FtpPassword").Value

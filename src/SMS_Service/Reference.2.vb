@@ -375,6 +375,34 @@ Namespace SMS_Service
         End Sub
     End Class
     
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="SMSSiteUserInfo", [Namespace]:="http://smslive247.com/bulksms/service"),  _
+     System.SerializableAttribute()>  _
+    Public Class SMSSiteUserInfo
+        Inherits Object
+        Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
+        
+        <System.NonSerializedAttribute()>  _
+        Private extensionDataField As System.Runtime.Serialization.ExtensionDataObject
+        
+        <Global.System.ComponentModel.BrowsableAttribute(false)>  _
+        Public Property ExtensionData() As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+            Get
+                Return Me.extensionDataField
+            End Get
+            Set
+                Me.extensionDataField = value
+            End Set
+        End Property
+        
+        Public Event PropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
+        
+        Protected Sub RaisePropertyChanged(ByVal propertyName As String)
+            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(propertyName))
+        End Sub
+    End Class
+    
     ''' <summary>
     ''' Request message for NewSiteUser. EditorBrowsable Advanced hides it from IntelliSense in some
     ''' settings, because callers normally go through the client's operation methods.
@@ -433,6 +461,25 @@ Namespace SMS_Service
         End Sub
     End Class
     
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Class NewSiteUserResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="http://smslive247.com/bulksms/service", Name:="NewSiteUserResponse", Order:=0)>  _
+        Public Body As NewSiteUserResponseBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As NewSiteUserResponseBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
     ''' <summary>
     ''' Reply to NewSiteUser. NewSiteUserResult is Nothing when the service sends no result element.
     ''' </summary>
@@ -452,6 +499,25 @@ Namespace SMS_Service
         Public Sub New(ByVal NewSiteUserResult As ResponseInfo)
             MyBase.New
             Me.NewSiteUserResult = NewSiteUserResult
+        End Sub
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Class UpdateSiteUserRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="http://smslive247.com/bulksms/service", Name:="UpdateSiteUser", Order:=0)>  _
+        Public Body As UpdateSiteUserRequestBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As UpdateSiteUserRequestBody)
+            MyBase.New
+            Me.Body = Body
         End Sub
     End Class
     
@@ -501,6 +567,25 @@ Namespace SMS_Service
         Public Sub New(ByVal Body As UpdateSiteUserResponseBody)
             MyBase.New
             Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://smslive247.com/bulksms/service"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Class UpdateSiteUserResponseBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public UpdateSiteUserResult As ResponseInfo
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal UpdateSiteUserResult As ResponseInfo)
+            MyBase.New
+            Me.UpdateSiteUserResult = UpdateSiteUserResult
         End Sub
     End Class
     
@@ -590,6 +675,25 @@ Namespace SMS_Service
         End Sub
     End Class
     
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Class GetAllSiteUsersRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="http://smslive247.com/bulksms/service", Name:="GetAllSiteUsers", Order:=0)>  _
+        Public Body As GetAllSiteUsersRequestBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As GetAllSiteUsersRequestBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
     ''' <summary>
     ''' Request for GetAllSiteUsers. It carries only the site token.
     ''' </summary>
@@ -614,6 +718,25 @@ Namespace SMS_Service
     
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Class GetAllSiteUsersResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="http://smslive247.com/bulksms/service", Name:="GetAllSiteUsersResponse", Order:=0)>  _
+        Public Body As GetAllSiteUsersResponseBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As GetAllSiteUsersResponseBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
      System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://smslive247.com/bulksms/service"),  _
      System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
     Public Class GetAllSiteUsersResponseBody
@@ -632,6 +755,25 @@ Namespace SMS_Service
         Public Sub New(ByVal GetAllSiteUsersResult() As SMSSiteUserInfo)
             MyBase.New
             Me.GetAllSiteUsersResult = GetAllSiteUsersResult
+        End Sub
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Class FlashSiteUserRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="http://smslive247.com/bulksms/service", Name:="FlashSiteUser", Order:=0)>  _
+        Public Body As FlashSiteUserRequestBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As FlashSiteUserRequestBody)
+            MyBase.New
+            Me.Body = Body
         End Sub
     End Class
     
@@ -714,6 +856,48 @@ Namespace SMS_Service
         End Sub
     End Class
     
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Class LoginRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute([Namespace]:="http://smslive247.com/bulksms/service", Name:="Login", Order:=0)>  _
+        Public Body As LoginRequestBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As LoginRequestBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://smslive247.com/bulksms/service"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Class LoginRequestBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public site_id As String
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=1)>  _
+        Public Password As String
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal site_id As String, ByVal Password As String)
+            MyBase.New
+            Me.site_id = site_id
+            Me.Password = Password
+        End Sub
+    End Class
+    
     ''' <summary>
     ''' Response message for the login operation. Body is taken unwrapped from the LoginResponse
     ''' element.
@@ -734,6 +918,25 @@ Namespace SMS_Service
         Public Sub New(ByVal Body As LoginResponseBody)
             MyBase.New
             Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://smslive247.com/bulksms/service"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Public Class LoginResponseBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public LoginResult As ResponseInfo
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal LoginResult As ResponseInfo)
+            MyBase.New
+            Me.LoginResult = LoginResult
         End Sub
     End Class
 End Namespace

@@ -1,5 +1,24 @@
 Namespace SMS_Service
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class ChangePwdRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="ChangePwd", Namespace:="http://smslive247.com/bulksms/service", Order:=0)>  _
+        Public Body As ChangePwdRequestBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As ChangePwdRequestBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
     ''' <summary>
     ''' Body of the password-change request. The DataContract namespace must match the one the
     ''' service declares, or neither side will recognise these elements. Fields are written in Order
@@ -173,6 +192,25 @@ Namespace SMS_Service
         End Sub
     End Class
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://smslive247.com/bulksms/service")>  _
+    Public Class RechargeResponseBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public RechargeResult As ResponseInfo
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal RechargeResult As ResponseInfo)
+            MyBase.New
+            Me.RechargeResult = RechargeResult
+        End Sub
+    End Class
+    
     ''' <summary>
     ''' Same unwrapped pattern: the element name UpdateAccountInfo is the only marker the service
     ''' sees for this operation.
@@ -242,6 +280,25 @@ Namespace SMS_Service
         Public Sub New(ByVal Body As UpdateAccountInfoResponseBody)
             MyBase.New
             Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://smslive247.com/bulksms/service")>  _
+    Public Class UpdateAccountInfoResponseBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public UpdateAccountInfoResult As ResponseInfo
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal UpdateAccountInfoResult As ResponseInfo)
+            MyBase.New
+            Me.UpdateAccountInfoResult = UpdateAccountInfoResult
         End Sub
     End Class
     
@@ -513,6 +570,25 @@ Namespace SMS_Service
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://smslive247.com/bulksms/service")>  _
+    Public Class GetMessagesResponseBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public GetMessagesResult() As SentMessageInfo
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal GetMessagesResult() As SentMessageInfo)
+            MyBase.New
+            Me.GetMessagesResult = GetMessagesResult
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
      System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
     Public Class DeleteMessageRequest
         
@@ -689,6 +765,25 @@ Namespace SMS_Service
         Public Sub New(ByVal InsertContactResult As ResponseInfo)
             MyBase.New
             Me.InsertContactResult = InsertContactResult
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class UpdateContactRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="UpdateContact", Namespace:="http://smslive247.com/bulksms/service", Order:=0)>  _
+        Public Body As UpdateContactRequestBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As UpdateContactRequestBody)
+            MyBase.New
+            Me.Body = Body
         End Sub
     End Class
     
