@@ -4,6 +4,6 @@
 ''' </summary>
 Partial Public Class GetPaymentLogSummaryByBank_Result
     Public Property BankName As String
-    Public Property PaymentCount As Nullable(Of Integer)
+    Public Property PaymentCount As Nullable(Of Long)
     Public Property TotalAmount As Nullable(Of Decimal)
 End Class

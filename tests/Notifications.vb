@@ -3,6 +3,21 @@
 ''' </summary>
 Public Module Notifications
 
+    Private lastId As Long = DateTime.UtcNow.Ticks \ 10000
+
+    ''' <summary>A numeric PaymentLogId that no earlier run has used.</summary>
+    Public Function NewPaymentLogId() As String
+        lastId += 1
+        Return lastId.ToString()
+    End Function
+
+    ''' <summary>Runs a counting query against the payment database; {0}, {1}... are parameters.</summary>
+    Public Function CountRows(Sql As String, ParamArray Values As Object()) As Long
+        Using db As New ZALTETROBankServiceDbEntities
+            Return db.Database.SqlQuery(Of Long)(Sql, Values).Single()
+        End Using
+    End Function
+
     Public Function NotificationXml(PaymentLogId As String, Amount As String,
                                     Optional IsReversal As Boolean = False,
                                     Optional OriginalPaymentLogId As String = "",
