@@ -3,6 +3,16 @@
 ''' </summary>
 Public Module Notifications
 
+    ''' <summary>The texts of what a stand-in (stubs/) recorded in its folder ("sms" or "mail").</summary>
+    Public Function StandInRecords(Kind As String) As String()
+        Dim folder = New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While Not IO.File.Exists(IO.Path.Combine(folder.FullName, "BankPaymentModel.sln"))
+            folder = folder.Parent
+        End While
+        Dim records = IO.Path.Combine(folder.FullName, ".data", "standins", Kind)
+        Return IO.Directory.GetFiles(records).Select(Function(f) IO.File.ReadAllText(f)).ToArray()
+    End Function
+
     Private lastId As Long = DateTime.UtcNow.Ticks \ 10000
 
     ''' <summary>A numeric PaymentLogId that no earlier run has used.</summary>

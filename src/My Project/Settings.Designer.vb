@@ -19,7 +19,8 @@ Namespace My
         End Property
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
-         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("4100")>  _
         Public ReadOnly Property SMSGatewaySiteID() As String
             Get
                 Return CType(Me("SMSGatewaySiteID"),String)
@@ -27,7 +28,8 @@ Namespace My
         End Property
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
-         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("gateway-pw")>  _
         Public ReadOnly Property SMSGatewayPassword() As String
             Get
                 Return CType(Me("SMSGatewayPassword"),String)
@@ -35,7 +37,8 @@ Namespace My
         End Property
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
-         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("MemberPortal")>  _
         Public ReadOnly Property SMSGatewayCallBack() As String
             Get
                 Return CType(Me("SMSGatewayCallBack"),String)
@@ -43,7 +46,8 @@ Namespace My
         End Property
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
-         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("sms-reports@portal.example")>  _
         Public ReadOnly Property SMSGatewayDeliveryEmail() As String
             Get
                 Return CType(Me("SMSGatewayDeliveryEmail"),String)
