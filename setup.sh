@@ -46,13 +46,18 @@ GRANT ALL PRIVILEGES ON BankPayments.* TO 'bankpayment'@'127.0.0.1';
 SQL
 mariadb --defaults-file="$cnf" BankPayments <src/Model.sql
 
+# The two mail hosts that the library names resolve to this machine, where the SMTP stand-in listens.
+grep -q "smtp.mailhost.example mail.payments.example" /etc/hosts ||
+  echo "127.0.0.1 smtp.mailhost.example mail.payments.example" >>/etc/hosts
+
 # The stand-ins for the outside servers (stubs/): the SMS gateway on 127.0.0.1:8247, with the site
-# id and password that src/App.config gives the library. They write what they receive under
-# .data/standins.
-if ! (exec 3<>/dev/tcp/127.0.0.1/8247) 2>/dev/null; then
+# id and password that src/App.config gives the library, and the SMTP receiver on 127.0.0.1:25.
+# They write what they receive under .data/standins.
+if ! (exec 3<>/dev/tcp/127.0.0.1/8247) 2>/dev/null || ! (exec 3<>/dev/tcp/127.0.0.1/25) 2>/dev/null; then
+  pkill -f StandIns.exe || true
   dotnet build stubs/StandIns.vbproj -nologo -v q
   mkdir -p "$data/standins"
-  nohup mono stubs/bin/Debug/net48/StandIns.exe out="$data/standins" sms-port=8247 site-id=4100 password=gateway-pw balance=100000 \
+  nohup mono stubs/bin/Debug/net48/StandIns.exe out="$data/standins" sms-port=8247 site-id=4100 password=gateway-pw balance=100000 smtp-port=25 \
     >"$data/standins/standins.log" 2>&1 &
-  for _ in $(seq 30); do (exec 3<>/dev/tcp/127.0.0.1/8247) 2>/dev/null && break; sleep 1; done
+  for _ in $(seq 30); do (exec 3<>/dev/tcp/127.0.0.1/25) 2>/dev/null && break; sleep 1; done
 fi
