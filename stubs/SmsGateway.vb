@@ -33,10 +33,7 @@ Public Class SmsGateway
         Console.WriteLine("SMS gateway stand-in listening on {0}", listener.Prefixes.First())
         Dim worker = New Threading.Thread(Sub()
                                             While True
-                                                Dim context = listener.GetContext()
-                                                SyncLock tokens
-                                                    Answer(context)
-                                                End SyncLock
+                                                Answer(listener.GetContext())
                                             End While
                                         End Sub)
         worker.IsBackground = True
@@ -61,7 +58,7 @@ Public Class SmsGateway
             reply = New XElement(Soap + "Fault", New XElement("faultcode", "soap:Client"), New XElement("faultstring", ex.Message))
         End Try
         Dim envelope As New XDocument(New XElement(Soap + "Envelope", New XAttribute(XNamespace.Xmlns + "soap", Soap), New XElement(Soap + "Body", reply)))
-        Dim bytes = Encoding.UTF8.GetBytes(envelope.Declaration?.ToString() & envelope.ToString(SaveOptions.DisableFormatting))
+        Dim bytes = Encoding.UTF8.GetBytes(envelope.ToString(SaveOptions.DisableFormatting))
         context.Response.StatusCode = status
         context.Response.ContentType = "text/xml; charset=utf-8"
         context.Response.OutputStream.Write(bytes, 0, bytes.Length)
