@@ -76,11 +76,12 @@ Public Class MailUtility
 
 
         Try
+            If AttachedFileName <> "" Then customermail.Attachments.Add(New Attachment(AttachedFileName))
 
             ' A new client is made for each message, on port 25, with no credentials or SSL set.
-            Dim client As New SmtpClient("smtp.mailhost.example", 25)
-
-            client.Send(customermail)
+            Using client As New SmtpClient("smtp.mailhost.example", 25)
+                client.Send(customermail)
+            End Using
 
             If True Then
                 customermail.Attachments.Clear()
@@ -89,6 +90,7 @@ Public Class MailUtility
 
 
         Catch ex As Exception
+            customermail.Dispose()
             Throw ex
         End Try
         customermail = Nothing

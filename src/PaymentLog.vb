@@ -168,10 +168,10 @@ Public Class PaymentLog
                     SMSStatus = "SENT"
                     'Recipient, SMS, SMSStatus (Sent or Not Sent), SMSServiceResponse (Balance string) 
                     Dim Mymessage = New SMSMessage()
-                    SMSMessage.Add(PayLog.CustomerPhoneNumber, MSGInfo.Message, SMSStatus, BalanceCount, PayLog.PaymentDate)
+                    SMSMessage.Add(Telephone, MSGInfo.Message, SMSStatus, BalanceCount, PayLog.PaymentDate)
                 Else
                     SMSStatus = "NOT SENT"
-                    SMSMessage.Add(PayLog.CustomerPhoneNumber, loginRes.ErrorMessage, SMSStatus, BalanceCount, PayLog.PaymentDate)
+                    SMSMessage.Add(Telephone, loginRes.ErrorMessage, SMSStatus, BalanceCount, PayLog.PaymentDate)
                 End If
 
             End If

@@ -72,9 +72,9 @@ Public Class PaymentNotificationRequest
     ''' </summary>
     Public Sub New(ByVal XMLStr As String)
 
-        ' The text is turned into ASCII bytes, so any character above U+007F reaches the parser as
-        ' '?'.
-        Dim stream As New MemoryStream(System.Text.Encoding.ASCII.GetBytes(XMLStr))
+        ' The text is turned into UTF-8 bytes, which the parser reads when the message declares no
+        ' other encoding.
+        Dim stream As New MemoryStream(System.Text.Encoding.UTF8.GetBytes(XMLStr))
 
         Dim ExportDataXML As XDocument
 
@@ -104,7 +104,7 @@ Public Class PaymentNotificationRequest
             PaymentLogId = ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("PaymentLogId").Value
             CustReference = ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("CustReference").Value
             AlternateCustReference = ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("AlternateCustReference").Value
-            Amount = ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("Amount").Value
+            Amount = Convert.ToDecimal(ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("Amount").Value, New CultureInfo("en-GB"))
             PaymentStatus = ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("PaymentStatus").Value
             PaymentMethod = ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("PaymentMethod").Value
             PaymentReference = ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("PaymentReference").Value
@@ -132,9 +132,8 @@ Public Class PaymentNotificationRequest
             ' is absent, every line from here to CategoryName fails.
             ItemName = ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("PaymentItems").Element("PaymentItem").Element("ItemName").Value
             ItemCode = ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("PaymentItems").Element("PaymentItem").Element("ItemCode").Value
-            ' The implicit String-to-Decimal conversion uses the current thread culture, unlike
-            ' the fixed en-GB culture used for the Amount read above.
-            ItemAmount = ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("PaymentItems").Element("PaymentItem").Element("ItemAmount").Value
+            ' Read with the same fixed en-GB culture as the Amount above.
+            ItemAmount = Convert.ToDecimal(ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("PaymentItems").Element("PaymentItem").Element("ItemAmount").Value, New CultureInfo("en-GB"))
             LeadBankCode = ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("PaymentItems").Element("PaymentItem").Element("LeadBankCode").Value
             LeadBankCbnCode = ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("PaymentItems").Element("PaymentItem").Element("LeadBankCbnCode").Value
             LeadBankName = ExportDataXML.Element("PaymentNotificationRequest").Element("Payments").Element("Payment").Element("PaymentItems").Element("PaymentItem").Element("LeadBankName").Value

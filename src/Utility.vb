@@ -16,15 +16,15 @@ Public Class Utility
         End With
 
         Try
-
+            If AttachedFileName <> "" Then msg.Attachments.Add(New Attachment(AttachedFileName))
         Catch ex As Exception
         End Try
 
-        ' Send errors are rethrown to the caller. The message is disposed only after a successful
-        ' send.
+        ' Send errors are rethrown to the caller, after the message is disposed.
         Try
-            Dim s As New SmtpClient("mail.payments.example", 25)
-            s.Send(msg)
+            Using s As New SmtpClient("mail.payments.example", 25)
+                s.Send(msg)
+            End Using
 
             If True Then
                 msg.Attachments.Clear()
@@ -32,6 +32,7 @@ Public Class Utility
             End If
 
         Catch ex As Exception
+            msg.Dispose()
             Throw ex
         End Try
 

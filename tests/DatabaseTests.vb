@@ -9,12 +9,13 @@ Public Class DatabaseTests
     <Fact>
     Public Sub NewPaymentIsStoredOnceWithAPin()
         Dim id = NewPaymentLogId()
-        Dim first = Save(NotificationXml(id, "2500.00"))
+        Dim first = Save(NotificationXml(id, "2500.00", CustomerName:="Adaeze Núñez-Ọbị"))
         Assert.Equal(id, first.PaymentLogId)
         Assert.Equal("0", first.Status)
         Dim stored = PaymentLog.GetPaymentLog(id)
         Assert.Equal(2500D, stored.Amount.Value)
         Assert.Equal("svcpass", stored.ServicePassword)
+        Assert.Equal("Adaeze Núñez-Ọbị", stored.CustomerName)
         Assert.Equal(New DateTime(2026, 12, 14, 9, 30, 0), stored.PaymentDate.Value)
         Assert.Matches("^[0-9]{10}$", stored.TransactionPin)
 

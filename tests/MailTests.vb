@@ -35,10 +35,14 @@ Public Class MailTests
     <Fact>
     Public Sub PaymentsMailComesFromItsOwnSender()
         Dim address = "utility" & NewPaymentLogId() & "@customer.example"
-        Utility.SendCustomerMail(address, "Receipt", "Your receipt")
+        Dim receipt = IO.Path.Combine(IO.Path.GetTempPath(), "receipt-" & address & ".txt")
+        IO.File.WriteAllText(receipt, "Receipt R-77 for 450.00")
+        Utility.SendCustomerMail(address, "Receipt", "Your receipt", receipt)
         Dim mail = Assert.Single(MailsTo(address))
         Assert.StartsWith("X-Envelope-From: <noreply@payments.example>", mail)
         Assert.Contains("Subject: Receipt", mail)
+        Assert.Contains(IO.Path.GetFileName(receipt), mail)
+        Assert.Contains(Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("Receipt R-77 for 450.00")), mail)
     End Sub
 
     <Fact>

@@ -23,6 +23,19 @@ Public Class ParsingTests
     End Sub
 
     <Fact>
+    Public Sub AmountsReadTheSameUnderACommaCulture()
+        Dim before = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Dim r As New PaymentNotificationRequest(NotificationXml("5005", "15000.50"))
+            Assert.Equal(15000.5D, r.Amount)
+            Assert.Equal(1500D, r.ItemAmount)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = before
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MissingPaymentItemThrows()
         Dim xml = XElement.Parse(NotificationXml("5002", "10"))
         xml.Element("Payments").Element("Payment").Element("PaymentItems").Element("PaymentItem").Remove()
