@@ -83,10 +83,8 @@ Public Class MailUtility
                 client.Send(customermail)
             End Using
 
-            If True Then
-                customermail.Attachments.Clear()
-                customermail.Dispose()
-            End If
+            customermail.Attachments.Clear()
+            customermail.Dispose()
 
 
         Catch ex As Exception

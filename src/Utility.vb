@@ -26,10 +26,8 @@ Public Class Utility
                 s.Send(msg)
             End Using
 
-            If True Then
-                msg.Attachments.Clear()
-                msg.Dispose()
-            End If
+            msg.Attachments.Clear()
+            msg.Dispose()
 
         Catch ex As Exception
             msg.Dispose()
