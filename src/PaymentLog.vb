@@ -105,20 +105,20 @@ Public Class PaymentLog
     Public Shared Sub SendNotification(ByVal PaymentLogId As String)
         Dim payLog As PaymentLog = GetPaymentLog(PaymentLogId)
 
-        Mailutility.SendInitialMail(payLog)
+        MailUtility.SendInitialMail(payLog)
         SENDSMS(payLog)
     End Sub
     Public Shared Sub SendNotification(ByVal PaymentLogId As String, ByVal EmailAddy As String, ByVal Telephone As String)
         Dim payLog As PaymentLog = GetPaymentLog(PaymentLogId)
 
-        Mailutility.SendInitialMail(payLog, EmailAddy)
+        MailUtility.SendInitialMail(payLog, EmailAddy)
         SENDSMS(payLog, Telephone)
     End Sub
     Public Shared Sub SendNotification(ByVal Paylogs As List(Of PaymentLog))
         Try
             If Paylogs.Count > 0 Then
                 Dim payLog As PaymentLog = Paylogs(0)
-                Mailutility.SendInitialMail(payLog)
+                MailUtility.SendInitialMail(payLog)
                 SENDSMS(payLog)
             End If
         Catch ex As Exception
@@ -146,10 +146,10 @@ Public Class PaymentLog
             Dim loginRes = SMSService.Login(siteId, Sitepassword)
 
             Dim BalanceCount As Integer
-            Dim CurrentBalance As String
+            Dim SiteToken As String
             If (loginRes.ErrorCode = 0) Then
 
-                CurrentBalance = loginRes.ExtraMessage
+                SiteToken = loginRes.ExtraMessage
                 BalanceCount = loginRes.CurrentBalance
                 MSGInfo.CallBack = My.Settings.SMSGatewayCallBack.ToString()
 
@@ -160,14 +160,13 @@ Public Class PaymentLog
                 MSGInfo.Message = String.Format("DEAR {0}, your payment was successful with the following transaction pin {1}. Thank you!", PayLog.CustomerName, PayLog.TransactionPin)
 
                 MSGInfo.MessageType = SMS_Service.SMSTypeEnum.TEXT
-                loginRes = SMSService.SendSMS(CurrentBalance, MSGInfo)
+                loginRes = SMSService.SendSMS(SiteToken, MSGInfo)
 
                 If (loginRes.ErrorCode = 0) Then
-                    CurrentBalance = loginRes.ExtraMessage
+                    SiteToken = loginRes.ExtraMessage
                     BalanceCount = loginRes.CurrentBalance
                     SMSStatus = "SENT"
                     'Recipient, SMS, SMSStatus (Sent or Not Sent), SMSServiceResponse (Balance string) 
-                    Dim Mymessage = New SMSMessage()
                     SMSMessage.Add(Telephone, MSGInfo.Message, SMSStatus, BalanceCount, PayLog.PaymentDate)
                 Else
                     SMSStatus = "NOT SENT"

@@ -44,7 +44,7 @@ Public Class Utility
     Public Shared Sub CreateNotificationLog(LogMsg As String, LogType As Integer, PaymentLogId As String)
         Dim _db As New ZALTETROBankServiceDbEntities
         Try
-            Dim Result As Integer = _db.UpdateNotificationLog(LogMsg, LogType, PaymentLogId)
+            _db.UpdateNotificationLog(LogMsg, LogType, PaymentLogId)
 
         Catch ex As Exception
 
