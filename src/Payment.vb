@@ -13,10 +13,9 @@ End Class
 
 Public Class PaymentNotificationResponse
     ''' <summary>
-    ''' The Integer literal 100 is converted to the string "100" on assignment, so both defaults
-    ''' serialize the same way.
+    ''' Both stay "100" unless SavePayment sets them.
     ''' </summary>
-    Public Property PaymentLogId As String = 100
+    Public Property PaymentLogId As String = "100"
     Public Property Status As String = "100"
     
     Public Function GenerateXML() As String
